@@ -56,6 +56,8 @@ Public Class CPrinterInfo
         ph = pgs.PaperSize.Height
         poy = pgs.PrintableArea.Top
         bm = ph - pgs.PrintableArea.Bottom
+        ' Mono leaves PrintableArea empty; the whole sheet is then printable.
+        If pgs.PrintableArea.IsEmpty Then rm = 0 : bm = 0
     End Sub
 
     ''' <summary>
