@@ -32,6 +32,7 @@ Public Class Main
             My.Settings.IncludeSubFolders = dlgOptions.CheckBoxSubFolders.Checked
             My.Settings.MaskIndex = dlgOptions.ComboBoxMask.SelectedIndex
             My.Settings.QualityIndex = dlgOptions.ComboBoxQuality.SelectedIndex
+            My.Settings.AcrossIndex = dlgOptions.ComboBoxAcross.SelectedIndex
             My.Settings.DownIndex = dlgOptions.ComboBoxDown.SelectedIndex
             My.Settings.SortIndex = dlgOptions.ComboBoxSort.SelectedIndex
             My.Settings.PrintDates = dlgOptions.CheckBoxDates.Checked
