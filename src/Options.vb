@@ -1,6 +1,6 @@
 Public Class Options
     ''' <summary>
-    ''' Set only by the OK button, so FormClosing checks the margins only when the dialog is closed
+    ''' Set only by the OK button. FormClosing checks the margins only when the dialog is closed
     ''' with OK. Cancel, Esc and the title bar close skip the checks.
     ''' </summary>
     Dim bOK As Boolean = False
@@ -149,7 +149,9 @@ Public Class Options
 
         ' Every check runs even after one fails, so one OK can show several messages, and focus
         ' ends on the last failing box.
-        If (bOK) Then
+        ' Keyed on DialogResult, which only the OK button sets to OK: Mono raises FormClosing
+        ' before the button's Click, so bOK is not yet set there.
+        If (DialogResult = Windows.Forms.DialogResult.OK) Then
             'Verify margins are valid
             If (Not (IsNumeric(TextBoxTop.Text)) Or Val(TextBoxTop.Text) < 0 Or Val(TextBoxTop.Text) > 2) Then
                 ' Or does not short-circuit, so Val runs even on non-numeric text; Val returns 0
@@ -227,8 +229,7 @@ Public Class Options
     End Sub
 
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
-        ' ButtonOK carries DialogResult.OK, so the form starts closing right after this handler,
-        ' and FormClosing then sees the flag.
+        ' ButtonOK carries DialogResult.OK, which is what FormClosing checks.
         bOK = True
     End Sub
 End Class
