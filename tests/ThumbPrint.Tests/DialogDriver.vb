@@ -12,6 +12,8 @@ Friend Class DialogDriver
     Private ReadOnly m_steps As New Queue(Of Tuple(Of Type, Integer, Action(Of Form)))
     Private ReadOnly m_handled As New HashSet(Of Form)
     Public ReadOnly Messages As New List(Of String)
+    ' Past this, every dialog still open is closed, so that a test fails rather than waits.
+    Private ReadOnly m_deadline As DateTime = DateTime.Now.AddSeconds(60)
 
     Public Sub New()
         m_timer.Start()
@@ -32,6 +34,11 @@ Friend Class DialogDriver
 
     Private Sub m_timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If DateTime.Now > m_deadline AndAlso f.Modal Then
+                Messages.Add("Timed out: " & f.Text)
+                f.Close()
+                Exit For
+            End If
             If Not f.Visible OrElse m_handled.Contains(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
                 m_handled.Add(f)
