@@ -1,11 +1,5 @@
 Public Class Options
     ''' <summary>
-    ''' Set only by the OK button. FormClosing checks the margins only when the dialog is closed
-    ''' with OK. Cancel, Esc and the title bar close skip the checks.
-    ''' </summary>
-    Dim bOK As Boolean = False
-
-    ''' <summary>
     ''' Saved indices must be -1 or fit the item lists, or SelectedIndex throws: mask 0–5, quality
     ''' 0–4, across 0–4 (2 to 6 columns), down 0–4 (4 to 8 rows), sort and label align 0–2. Example:
     ''' AcrossIndex 1 gives 3 columns.
@@ -149,8 +143,9 @@ Public Class Options
 
         ' Every check runs even after one fails, so one OK can show several messages, and focus
         ' ends on the last failing box.
-        ' Keyed on DialogResult, which only the OK button sets to OK: Mono raises FormClosing
-        ' before the button's Click, so bOK is not yet set there.
+        ' Only the OK button sets DialogResult to OK, so Cancel, Esc and the title bar close skip
+        ' the checks; a cancelled close resets it to None. (Mono raises FormClosing before the
+        ' button's Click, so a flag set in Click would come too late.)
         If (DialogResult = Windows.Forms.DialogResult.OK) Then
             'Verify margins are valid
             If (Not (IsNumeric(TextBoxTop.Text)) Or Val(TextBoxTop.Text) < 0 Or Val(TextBoxTop.Text) > 2) Then
@@ -222,14 +217,5 @@ Public Class Options
                 e.Cancel = True
             End If
         End If
-
-        ' Reset on every close attempt, so after a rejected OK the user can still leave with
-        ' Cancel without being checked again.
-        bOK = False
-    End Sub
-
-    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
-        ' ButtonOK carries DialogResult.OK, which is what FormClosing checks.
-        bOK = True
     End Sub
 End Class
