@@ -81,6 +81,53 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub PreviewShowsThePagesAndPrintsNothing()
+        AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 30, ".jpg", ImageFormat.Jpeg)
+        Dim frm As New Main
+        Using driver As New DialogDriver
+            ' The preview draws its pages when it is painted, as it is before a user closes it.
+            driver.Answer(Of PrintPreviewDialog)(Sub(dlg)
+                                                     dlg.PrintPreviewControl.Refresh()
+                                                     dlg.Close()
+                                                 End Sub)
+            Try
+                frm.Show()
+                frm.ToolStripPrintPreview.PerformClick()
+                Assert.Equal(100, frm.ToolStripProgress.Value)
+            Finally
+                frm.Close()
+            End Try
+            Assert.Equal(0, driver.Pending)
+            Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
+        End Using
+
+        ' A print of these pages reaches the queue's folder within the second and a half this waits.
+        Assert.Empty(NewPdfTexts(0))
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsThePrintAfterThePageItIsOn()
+        ' 60 pictures at the default 4 across and 6 down fill 3 pages.
+        AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 60, ".jpg", ImageFormat.Jpeg)
+        Dim frm As New Main
+        Using driver As New DialogDriver, cancel As New Timer With {.Interval = 50}
+            ' PrintPage calls Application.DoEvents, so this ticks while the job prints.
+            AddHandler cancel.Tick, Sub() If frm.ButtonCancel.Visible Then frm.ButtonCancel.PerformClick()
+            Try
+                frm.Show()
+                cancel.Start()
+                frm.ToolStripPrint.PerformClick()
+                Assert.True(frm.ToolStrip1.Enabled)
+            Finally
+                frm.Close()
+            End Try
+            Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
+        End Using
+
+        Assert.InRange(Pages(Assert.Single(NewPdfTexts(1))), 1, 2)
+    End Sub
+
+    <Fact>
     Public Sub PrintAsksForAFolderWithPhotos()
         Dim empty As String = m_folders.AddPhotos("empty", "x", 0, ".jpg", ImageFormat.Jpeg)
         Using driver As New DialogDriver
