@@ -111,8 +111,8 @@ Public Class CThumbnail
 
         clsGraphics = New CGraphics()
         m_bCancelCurrentAction = False
-        ' PrintPage measures fonts and sizes the grid only while this is 1, so it must be reset
-        ' before every job.
+        ' PrintPage measures fonts and sizes the grid only on the first page of a run, which
+        ' BeginPrint sets again for every run.
         m_lngCurrentPage = 1
         ' Margins takes hundredths of an inch while the settings hold inches, so 0.5 becomes 50.
         m_margins = New printing.margins(CInt(m_sngMarginLeft * 100), CInt(m_sngMarginRight * 100), CInt(m_sngMarginTop * 100), CInt(m_sngMarginBottom * 100))
@@ -127,6 +127,7 @@ Public Class CThumbnail
             ppd = New PrintPreviewDialog
             ppd.Document = PrintDoc
             ppd.ShowDialog()
+            ppd.Dispose()
         Else
             If My.Settings.PrinterPrompt = True Then
                 ppdlg = New PrintDialog
@@ -136,21 +137,31 @@ Public Class CThumbnail
                 ppdlg.AllowSelection = True
                 ppdlg.AllowSomePages = True
                 ppdlg.ShowNetwork = False
+                ' The dialog offers and checks the pages 1 to the page count.
+                PrintDoc.PrinterSettings.MinimumPage = 1
+                PrintDoc.PrinterSettings.MaximumPage = m_lngPageCount
+                PrintDoc.PrinterSettings.FromPage = 1
+                PrintDoc.PrinterSettings.ToPage = m_lngPageCount
 
                 dlgResult = ppdlg.ShowDialog()
                 If dlgResult = DialogResult.OK Then
                     PrintDoc.Print()
                 End If
+                ppdlg.Dispose()
             Else
                 PrintDoc.Print()
             End If
 
         End If
+        m_brushLabel.Dispose()
+        m_brushHeader.Dispose()
+        m_brushFooter.Dispose()
+        PrintDoc.Dispose()
         Return True
-' Shows the error and resumes after the failing statement, so the remaining steps still run.
+' Shows the error and reports the job as failed.
 pdErr:
         MsgBox("Start Printing Error: " & Err.Number.ToString & " - " & Err.Description, MsgBoxStyle.Critical)
-        Resume Next
+        Return False
     End Function
 
     ''' <summary>
@@ -201,8 +212,9 @@ pdErr:
         e.Graphics.PageUnit = GraphicsUnit.Inch
         e.PageSettings.Margins = m_margins
 
-        ' Layout is worked out once on the first page and reused for every later page of the job.
-        If m_lngCurrentPage = 1 Then
+        ' Layout is worked out once on the first page printed and reused for every later page of
+        ' the run.
+        If m_lngCurrentPage = m_minPage Then
             szLine = e.Graphics.MeasureString("W", m_fontLabel)
             m_sngLabelFontHeight = szLine.Height
             m_xSep = 0.125
@@ -359,8 +371,8 @@ pdErr:
         End If
 
         ' The counter advances only when another page follows, so after the last page it stays at
-        ' the page count.
-        If m_lngCurrentPage < m_lngPageCount Then
+        ' the last page printed.
+        If m_lngCurrentPage < m_maxPage Then
             e.HasMorePages = True
             m_lngCurrentPage = m_lngCurrentPage + 1
         Else
@@ -370,6 +382,20 @@ pdErr:
 prErr:
         MsgBox("Printing Error: " & Err.Number.ToString & " - " & Err.Description, MsgBoxStyle.Critical)
         Resume Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts every run, the preview's and a print from the preview window too, at the first page
+    ''' of the range chosen in the print dialog, or at page 1.
+    ''' </summary>
+    Private Sub PrintDoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDoc.BeginPrint
+        m_minPage = 1
+        m_maxPage = m_lngPageCount
+        If PrintDoc.PrinterSettings.PrintRange = PrintRange.SomePages Then
+            m_minPage = PrintDoc.PrinterSettings.FromPage
+            m_maxPage = PrintDoc.PrinterSettings.ToPage
+        End If
+        m_lngCurrentPage = m_minPage
     End Sub
 
     ''' <summary>

@@ -23,7 +23,14 @@ Friend Class DialogDriver
     ''' Runs action on the next open T once afterMessages message boxes have been closed.
     ''' </summary>
     Public Sub Answer(Of T As Form)(ByVal action As Action(Of T), Optional ByVal afterMessages As Integer = 0)
-        m_steps.Enqueue(Tuple.Create(Of Type, Integer, Action(Of Form))(GetType(T), afterMessages, Sub(f) action(DirectCast(f, T))))
+        Answer(GetType(T), Sub(f) action(DirectCast(f, T)), afterMessages)
+    End Sub
+
+    ''' <summary>
+    ''' The same for a form whose class is not public, such as the one a CommonDialog shows.
+    ''' </summary>
+    Public Sub Answer(ByVal formType As Type, ByVal action As Action(Of Form), Optional ByVal afterMessages As Integer = 0)
+        m_steps.Enqueue(Tuple.Create(formType, afterMessages, action))
     End Sub
 
     Public ReadOnly Property Pending As Integer

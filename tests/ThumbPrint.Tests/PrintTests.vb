@@ -53,6 +53,10 @@ Public Class PrintTests
         Return text.Count(Function(c) c = ChrW(12))
     End Function
 
+    Private Shared Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
     <Fact>
     Public Sub PrintWritesOnePdfPerFolderWithTheEvalNotice()
         Dim photos As String = m_folders.AddPhotos("photos", "p", 30, ".jpg", ImageFormat.Jpeg)
@@ -103,6 +107,63 @@ Public Class PrintTests
 
         ' A print of these pages reaches the queue's folder within the second and a half this waits.
         Assert.Empty(NewPdfTexts(0))
+    End Sub
+
+    <Fact>
+    Public Sub PrintFromThePreviewWindowPrintsEveryPage()
+        AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 30, ".jpg", ImageFormat.Jpeg)
+        Dim frm As New Main
+        Using driver As New DialogDriver
+            ' The print button in the preview window does what this does on Windows: the preview has
+            ' put the document's own print controller back, and the button calls Print. Mono's
+            ' button does nothing, and Mono leaves the preview's controller on the document.
+            driver.Answer(Of PrintPreviewDialog)(Sub(dlg)
+                                                     dlg.PrintPreviewControl.Refresh()
+                                                     dlg.Document.PrintController = New Printing.StandardPrintController
+                                                     dlg.Document.Print()
+                                                     dlg.Close()
+                                                 End Sub)
+            Try
+                frm.Show()
+                frm.ToolStripPrintPreview.PerformClick()
+            Finally
+                frm.Close()
+            End Try
+            Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
+        End Using
+
+        Assert.Equal(2, Pages(Assert.Single(NewPdfTexts(1))))
+    End Sub
+
+    <Fact>
+    Public Sub PrintDialogPagesPrintsOnlyThoseOfTheFolder()
+        ' 60 pictures at the default 4 across and 6 down fill 3 pages.
+        AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 60, ".jpg", ImageFormat.Jpeg)
+        AppSettings.Default.PrinterPrompt = True
+        Dim frm As New Main
+        Using driver As New DialogDriver
+            driver.Answer(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic),
+                          Sub(dlg)
+                              Descendants(dlg).OfType(Of RadioButton)().Single(Function(r) r.Text = "Pa&ges").Checked = True
+                              ' The copies box holds a TextBox of a class of its own.
+                              Dim range As List(Of Control) = Descendants(dlg).Where(Function(c) c.GetType() Is GetType(TextBox)).OrderBy(Function(t) t.Left).ToList()
+                              range(0).Text = "2"
+                              range(1).Text = "3"
+                              DirectCast(dlg.AcceptButton, Button).PerformClick()
+                          End Sub)
+            Try
+                frm.Show()
+                frm.ToolStripPrint.PerformClick()
+                ' Reached only with the last picture, on page 3.
+                Assert.Equal(100, frm.ToolStripProgress.Value)
+            Finally
+                frm.Close()
+            End Try
+            Assert.Equal(0, driver.Pending)
+            Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
+        End Using
+
+        Assert.Equal(2, Pages(Assert.Single(NewPdfTexts(1))))
     End Sub
 
     <Fact>
