@@ -34,7 +34,7 @@ Public Class CPrinterInfo
 
     Private Declare Function GetDeviceCaps Lib "gdi32" (ByVal hdc As System.IntPtr, ByVal nIndex As Integer) As Integer
     Private Declare Function OpenPrinter Lib "winspool.drv" Alias "OpenPrinterA" (ByVal pPrinterName As String, ByRef phPrinter As IntPtr, ByVal pDefault As Int32) As Integer
-    Private Declare Function ClosePrinter Lib "winspool.drv" (ByVal hPrinter As Integer) As Integer
+    Private Declare Function ClosePrinter Lib "winspool.drv" (ByVal hPrinter As IntPtr) As Integer
     Private Declare Function DocumentProperties Lib "winspool.drv" Alias "DocumentPropertiesA" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, <MarshalAs(UnmanagedType.LPStr)> ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Int32) As Integer
 
     ''' <summary>
@@ -138,17 +138,18 @@ Public Class CPrinterInfo
             ' With mode 0 the call returns the size in bytes the DEVMODE buffer needs.
             pbytes = DocumentProperties(windowHandle, hPrinter, printerName, IntPtr.Zero, IntPtr.Zero, 0)
             ptrData = Marshal.AllocCoTaskMem(pbytes)
-            Marshal.Copy(b, 0, ptrData, (b.Length - 1))
+            Marshal.Copy(b, 0, ptrData, b.Length)
             bSet = False
             ' 2 Or 12 combines the output buffer, prompt and input buffer flags, so one buffer is
             ' both read and written.
             ret = DocumentProperties(windowHandle, hPrinter, printerName, ptrData, ptrData, (2 Or 12))
             If (ret = IDOK) Then
                 ReDim b(pbytes - 1)
-                Marshal.Copy(ptrData, b, 0, (pbytes - 1))
+                Marshal.Copy(ptrData, b, 0, pbytes)
                 bSet = True
             End If
-            If hPrinter.ToInt32 <> 0 Then
+            Marshal.FreeCoTaskMem(ptrData)
+            If hPrinter <> IntPtr.Zero Then
                 ClosePrinter(hPrinter)
             End If
             Return bSet

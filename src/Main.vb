@@ -174,7 +174,7 @@ Public Class Main
         '-----------------------
 Init_Error:
         MsgBox("Init Error: " + Err.Number.ToString + " - " + Err.Description, MsgBoxStyle.Critical)
-        Resume Next
+        EnableForm(True)
     End Sub
 
     ''' <summary>

@@ -148,24 +148,24 @@ Public Class Options
         ' button's Click, so a flag set in Click would come too late.)
         If (DialogResult = Windows.Forms.DialogResult.OK) Then
             'Verify margins are valid
-            If (Not (IsNumeric(TextBoxTop.Text)) Or Val(TextBoxTop.Text) < 0 Or Val(TextBoxTop.Text) > 2) Then
-                ' Or does not short-circuit, so Val runs even on non-numeric text; Val returns 0
-                ' there rather than throwing. The range is inclusive: 0 and 2 pass, 2.01 fails.
+            If (Not (IsNumeric(TextBoxTop.Text)) OrElse CDbl(TextBoxTop.Text) < 0 OrElse CDbl(TextBoxTop.Text) > 2) Then
+                ' CDbl reads the number in the regional format, as Main does when it stores it. The
+                ' range is inclusive: 0 and 2 pass, 2.01 fails.
                 MsgBox("The value entered must be a valid number between 0.00 and 2.00. Please re-enter the value or click the Cancel button to restore your previous setting.", vbExclamation)
                 TextBoxTop.Focus()
                 e.Cancel = True
             End If
-            If (Not (IsNumeric(TextBoxBottom.Text)) Or Val(TextBoxBottom.Text) < 0 Or Val(TextBoxBottom.Text) > 2) Then
+            If (Not (IsNumeric(TextBoxBottom.Text)) OrElse CDbl(TextBoxBottom.Text) < 0 OrElse CDbl(TextBoxBottom.Text) > 2) Then
                 MsgBox("The value entered must be a valid number between 0.00 and 2.00. Please re-enter the value or click the Cancel button to restore your previous setting.", vbExclamation)
                 TextBoxBottom.Focus()
                 e.Cancel = True
             End If
-            If (Not (IsNumeric(TextBoxLeft.Text)) Or Val(TextBoxLeft.Text) < 0 Or Val(TextBoxLeft.Text) > 2) Then
+            If (Not (IsNumeric(TextBoxLeft.Text)) OrElse CDbl(TextBoxLeft.Text) < 0 OrElse CDbl(TextBoxLeft.Text) > 2) Then
                 MsgBox("The value entered must be a valid number between 0.00 and 2.00. Please re-enter the value or click the Cancel button to restore your previous setting.", vbExclamation)
                 TextBoxLeft.Focus()
                 e.Cancel = True
             End If
-            If (Not (IsNumeric(TextBoxRight.Text)) Or Val(TextBoxRight.Text) < 0 Or Val(TextBoxRight.Text) > 2) Then
+            If (Not (IsNumeric(TextBoxRight.Text)) OrElse CDbl(TextBoxRight.Text) < 0 OrElse CDbl(TextBoxRight.Text) > 2) Then
                 MsgBox("The value entered must be a valid number between 0.00 and 2.00. Please re-enter the value or click the Cancel button to restore your previous setting.", vbExclamation)
                 TextBoxRight.Focus()
                 e.Cancel = True
@@ -177,8 +177,9 @@ Public Class Options
             'Check top margin
             strMinimum = Format(PInfo.NonPrintableTopMargin, "0.00")
             ' The minimum is compared after rounding to two decimals. A non-printable margin of
-            ' 0.166 in. becomes 0.17, so 0.16 is rejected and 0.17 passes.
-            If Val(TextBoxTop.Text) < Val(strMinimum) Then
+            ' 0.166 in. becomes 0.17, so 0.16 is rejected and 0.17 passes. Text that is no number
+            ' has been refused above.
+            If IsNumeric(TextBoxTop.Text) AndAlso CDbl(TextBoxTop.Text) < CDbl(strMinimum) Then
                 strMessage = "The minimum top margin is " & strMinimum & " in."
                 MsgBox(strMessage, vbExclamation)
                 ' The box is filled with the minimum so that a second OK passes this check.
@@ -189,7 +190,7 @@ Public Class Options
 
             'Check bottom margin
             strMinimum = Format(PInfo.NonPrintableBottomMargin, "0.00")
-            If Val(TextBoxBottom.Text) < Val(strMinimum) Then
+            If IsNumeric(TextBoxBottom.Text) AndAlso CDbl(TextBoxBottom.Text) < CDbl(strMinimum) Then
                 strMessage = "The minimum bottom margin is " & strMinimum & " in."
                 MsgBox(strMessage, vbExclamation)
                 TextBoxBottom.Text = strMinimum
@@ -199,7 +200,7 @@ Public Class Options
 
             'Check left margin
             strMinimum = Format(PInfo.NonPrintableLeftMargin, "0.00")
-            If Val(TextBoxLeft.Text) < Val(strMinimum) Then
+            If IsNumeric(TextBoxLeft.Text) AndAlso CDbl(TextBoxLeft.Text) < CDbl(strMinimum) Then
                 strMessage = "The minimum left margin is " & strMinimum & " in."
                 MsgBox(strMessage, vbExclamation)
                 TextBoxLeft.Text = strMinimum
@@ -209,7 +210,7 @@ Public Class Options
 
             'Check right margin
             strMinimum = Format(PInfo.NonPrintableRightMargin, "0.00")
-            If Val(TextBoxRight.Text) < Val(strMinimum) Then
+            If IsNumeric(TextBoxRight.Text) AndAlso CDbl(TextBoxRight.Text) < CDbl(strMinimum) Then
                 strMessage = "The minimum right margin is " & strMinimum & " in."
                 MsgBox(strMessage, vbExclamation)
                 TextBoxRight.Text = strMinimum

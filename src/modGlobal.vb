@@ -21,10 +21,10 @@ Module modGlobal
 
             If Severity = -1 Then
                 PrintLine(LogHandle, vbNewLine & "--------------------------------------------------------------------------------")
-                PrintLine(LogHandle, "ThumbPrint (" & My.Application.Info.Version.ToString & ") Debug Log File - " & Format(Now, "MM/dd/yyyy hh:mm:ss"))
+                PrintLine(LogHandle, "ThumbPrint (" & My.Application.Info.Version.ToString & ") Debug Log File - " & Format(Now, "MM/dd/yyyy HH:mm:ss"))
                 PrintLine(LogHandle, "--------------------------------------------------------------------------------" & vbNewLine)
             Else
-                PrintLine(LogHandle, Format(Now, "MM/dd/yyyy hh:mm:ss") & vbTab & Severity & vbTab & strLogString)
+                PrintLine(LogHandle, Format(Now, "MM/dd/yyyy HH:mm:ss") & vbTab & Severity & vbTab & strLogString)
             End If
 
 ' Reached after a normal write as well as on error, so the file is closed either way.

@@ -145,5 +145,23 @@ Public Class MainTests
         Assert.Equal(0.25!, AppSettings.Default.TopMargin)
         Assert.Equal(1, AppSettings.Default.AcrossIndex)
         Assert.Equal(1, reopened)
+
+        ' Where the comma is the decimal separator, 2,5 is above the 2 inches allowed.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using driver As New DialogDriver
+                driver.Answer(Of Options)(Sub(dlg)
+                                              dlg.TextBoxTop.Text = "2,5"
+                                              dlg.ButtonOK.PerformClick()
+                                          End Sub)
+                driver.Answer(Of Options)(Sub(dlg) dlg.ButtonCancel.PerformClick(), 1)
+                WithMain(Sub(frm) frm.ToolStripOptions.PerformClick())
+                Assert.Contains("between 0.00 and 2.00", Assert.Single(driver.Messages))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(0.25!, AppSettings.Default.TopMargin)
     End Sub
 End Class
