@@ -24,7 +24,7 @@ Public Class MainTests
     ''' <summary>
     ''' Shows a new main window as the program's start does, runs test, then closes the window.
     ''' </summary>
-    Private Sub WithMain(ByVal test As Action(Of Main))
+    Friend Shared Sub WithMain(ByVal test As Action(Of Main))
         Dim frm As New Main
         Try
             frm.Show()

@@ -69,15 +69,11 @@ Public Class PrintTests
         AppSettings.Default.SortIndex = 2
         AppSettings.Default.IncludeSubFolders = True
         AppSettings.Default.Folder = photos
-        Dim frm As New Main
         Using driver As New DialogDriver
-            Try
-                frm.Show()
-                frm.ToolStripPrint.PerformClick()
-                Assert.Equal(100, frm.ToolStripProgress.Value)
-            Finally
-                frm.Close()
-            End Try
+            MainTests.WithMain(Sub(frm)
+                                   frm.ToolStripPrint.PerformClick()
+                                   Assert.Equal(100, frm.ToolStripProgress.Value)
+                               End Sub)
             Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
         End Using
 
@@ -87,20 +83,16 @@ Public Class PrintTests
     <Fact>
     Public Sub PreviewShowsThePagesAndPrintsNothing()
         AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 30, ".jpg", ImageFormat.Jpeg)
-        Dim frm As New Main
         Using driver As New DialogDriver
             ' The preview draws its pages when it is painted, as it is before a user closes it.
             driver.Answer(Of PrintPreviewDialog)(Sub(dlg)
                                                      dlg.PrintPreviewControl.Refresh()
                                                      dlg.Close()
                                                  End Sub)
-            Try
-                frm.Show()
-                frm.ToolStripPrintPreview.PerformClick()
-                Assert.Equal(100, frm.ToolStripProgress.Value)
-            Finally
-                frm.Close()
-            End Try
+            MainTests.WithMain(Sub(frm)
+                                   frm.ToolStripPrintPreview.PerformClick()
+                                   Assert.Equal(100, frm.ToolStripProgress.Value)
+                               End Sub)
             Assert.Equal(0, driver.Pending)
             Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
         End Using
@@ -112,7 +104,6 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintFromThePreviewWindowPrintsEveryPage()
         AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 30, ".jpg", ImageFormat.Jpeg)
-        Dim frm As New Main
         Using driver As New DialogDriver
             ' The print button in the preview window does what this does on Windows: the preview has
             ' put the document's own print controller back, and the button calls Print. Mono's
@@ -123,12 +114,7 @@ Public Class PrintTests
                                                      dlg.Document.Print()
                                                      dlg.Close()
                                                  End Sub)
-            Try
-                frm.Show()
-                frm.ToolStripPrintPreview.PerformClick()
-            Finally
-                frm.Close()
-            End Try
+            MainTests.WithMain(Sub(frm) frm.ToolStripPrintPreview.PerformClick())
             Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
         End Using
 
@@ -140,7 +126,6 @@ Public Class PrintTests
         ' 60 pictures at the default 4 across and 6 down fill 3 pages.
         AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 60, ".jpg", ImageFormat.Jpeg)
         AppSettings.Default.PrinterPrompt = True
-        Dim frm As New Main
         Using driver As New DialogDriver
             driver.Answer(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic),
                           Sub(dlg)
@@ -151,14 +136,11 @@ Public Class PrintTests
                               range(1).Text = "3"
                               DirectCast(dlg.AcceptButton, Button).PerformClick()
                           End Sub)
-            Try
-                frm.Show()
-                frm.ToolStripPrint.PerformClick()
-                ' Reached only with the last picture, on page 3.
-                Assert.Equal(100, frm.ToolStripProgress.Value)
-            Finally
-                frm.Close()
-            End Try
+            MainTests.WithMain(Sub(frm)
+                                   frm.ToolStripPrint.PerformClick()
+                                   ' Reached only with the last picture, on page 3.
+                                   Assert.Equal(100, frm.ToolStripProgress.Value)
+                               End Sub)
             Assert.Equal(0, driver.Pending)
             Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
         End Using
@@ -170,18 +152,14 @@ Public Class PrintTests
     Public Sub CancelStopsThePrintAfterThePageItIsOn()
         ' 60 pictures at the default 4 across and 6 down fill 3 pages.
         AppSettings.Default.Folder = m_folders.AddPhotos("photos", "p", 60, ".jpg", ImageFormat.Jpeg)
-        Dim frm As New Main
         Using driver As New DialogDriver, cancel As New Timer With {.Interval = 50}
-            ' PrintPage calls Application.DoEvents, so this ticks while the job prints.
-            AddHandler cancel.Tick, Sub() If frm.ButtonCancel.Visible Then frm.ButtonCancel.PerformClick()
-            Try
-                frm.Show()
-                cancel.Start()
-                frm.ToolStripPrint.PerformClick()
-                Assert.True(frm.ToolStrip1.Enabled)
-            Finally
-                frm.Close()
-            End Try
+            MainTests.WithMain(Sub(frm)
+                                   ' PrintPage calls Application.DoEvents, so this ticks while the job prints.
+                                   AddHandler cancel.Tick, Sub() If frm.ButtonCancel.Visible Then frm.ButtonCancel.PerformClick()
+                                   cancel.Start()
+                                   frm.ToolStripPrint.PerformClick()
+                                   Assert.True(frm.ToolStrip1.Enabled)
+                               End Sub)
             Assert.Equal({"The Thumbnails printed successfully."}, driver.Messages)
         End Using
 
@@ -194,13 +172,7 @@ Public Class PrintTests
         Using driver As New DialogDriver
             For Each folder As String In {"", Path.Combine(m_folders.Root, "missing"), empty}
                 AppSettings.Default.Folder = folder
-                Dim frm As New Main
-                Try
-                    frm.Show()
-                    frm.ToolStripPrint.PerformClick()
-                Finally
-                    frm.Close()
-                End Try
+                MainTests.WithMain(Sub(frm) frm.ToolStripPrint.PerformClick())
             Next
             Assert.Equal({"You must select a valid folder.", "You must select a valid folder.", "You must select a folder with photos before printing."}, driver.Messages)
         End Using
