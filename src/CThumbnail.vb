@@ -46,7 +46,7 @@ Public Class CThumbnail
     Private m_sngMarginRight As Single
     Private m_sngMarginTop As Single
     Private m_sngMarginBottom As Single
-    Private m_margins As printing.margins
+    Private m_margins As Printing.Margins
 
     Public WriteOnly Property CancelCurrentAction() As Boolean
         Set(ByVal Value As Boolean)
@@ -115,7 +115,7 @@ Public Class CThumbnail
         ' BeginPrint sets again for every run.
         m_lngCurrentPage = 1
         ' Margins takes hundredths of an inch while the settings hold inches, so 0.5 becomes 50.
-        m_margins = New printing.margins(CInt(m_sngMarginLeft * 100), CInt(m_sngMarginRight * 100), CInt(m_sngMarginTop * 100), CInt(m_sngMarginBottom * 100))
+        m_margins = New Printing.Margins(CInt(m_sngMarginLeft * 100), CInt(m_sngMarginRight * 100), CInt(m_sngMarginTop * 100), CInt(m_sngMarginBottom * 100))
 
         PrintDoc = New Printing.PrintDocument
         PrintDoc.PrinterSettings.DefaultPageSettings.Margins = m_margins
@@ -251,7 +251,7 @@ pdErr:
         For lngPic = (m_lngCurrentPage - 1) * (m_lngAcross * m_lngDown) + 1 To lngCount
 
             ' The percentage is for the whole job, not the page: picture 6 of 25 reports 24.
-            RaiseEvent PrintProgress(CInt((lngPic / CDbl(m_lngImageCount) * 100)))
+            RaiseEvent PrintProgress(CInt(lngPic / m_lngImageCount * 100))
             ' Lets a cancel request be processed mid-page; a cancelled page still gets its header
             ' and footer.
             Application.DoEvents()
