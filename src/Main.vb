@@ -304,7 +304,7 @@ Init_Error:
 
         'the following code is placed here so it only fires once during startup
         Dim strNote As String = ""
-        strNote = strNote & "Note: This is an evaluation version of ThumbPrint. The evaluation version prints 'Eval Version' randomly." & Chr(13) & Chr(10)
+        strNote = strNote & "Note: This is an evaluation version of ThumbPrint. The evaluation version prints 'Eval Version' randomly." & vbCrLf
         strNote = strNote & "Please click the Upgrade button to remove the evaluation messages."
         LabelEval.Text = strNote
 
