@@ -20,7 +20,7 @@ Public Class CPrinterInfo
     Private Const PHYSICALOFFSETY As Integer = 113
     Private Const VERTRES As Integer = 10                                               '// Y - Height in pixels
     Private Const IDOK As Short = 1
-    Private b() As Byte
+    Private devModeBytes() As Byte
     Private ppix As Integer
     Private pw As Integer
     Private pox As Integer
@@ -138,14 +138,13 @@ Public Class CPrinterInfo
             ' With mode 0 the call returns the size in bytes the DEVMODE buffer needs.
             pbytes = DocumentProperties(windowHandle, hPrinter, printerName, IntPtr.Zero, IntPtr.Zero, 0)
             ptrData = Marshal.AllocCoTaskMem(pbytes)
-            Marshal.Copy(b, 0, ptrData, b.Length)
-            bSet = False
+            Marshal.Copy(devModeBytes, 0, ptrData, devModeBytes.Length)
             ' 2 Or 12 combines the output buffer, prompt and input buffer flags, so one buffer is
             ' both read and written.
             ret = DocumentProperties(windowHandle, hPrinter, printerName, ptrData, ptrData, (2 Or 12))
             If (ret = IDOK) Then
-                ReDim b(pbytes - 1)
-                Marshal.Copy(ptrData, b, 0, pbytes)
+                ReDim devModeBytes(pbytes - 1)
+                Marshal.Copy(ptrData, devModeBytes, 0, pbytes)
                 bSet = True
             End If
             Marshal.FreeCoTaskMem(ptrData)
@@ -163,10 +162,10 @@ Public Class CPrinterInfo
     ''' </summary>
     Public Property DevMode() As Byte()
         Get
-            Return b
+            Return devModeBytes
         End Get
         Set(ByVal Value As Byte())
-            b = Value
+            devModeBytes = Value
         End Set
     End Property
 End Class
