@@ -111,9 +111,6 @@ Public Class CThumbnail
 
         clsGraphics = New CGraphics()
         m_bCancelCurrentAction = False
-        ' PrintPage measures fonts and sizes the grid only on the first page of a run, which
-        ' BeginPrint sets again for every run.
-        m_lngCurrentPage = 1
         ' Margins takes hundredths of an inch while the settings hold inches, so 0.5 becomes 50.
         m_margins = New Printing.Margins(CInt(m_sngMarginLeft * 100), CInt(m_sngMarginRight * 100), CInt(m_sngMarginTop * 100), CInt(m_sngMarginBottom * 100))
 
